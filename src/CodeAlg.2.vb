@@ -29,7 +29,7 @@ Partial Module CodeAlg
             ' counts.
             If UCase(Окно20Окно20.Props.MainForm) = UCase(trans("Да")) Or proj.isCLOSING Then
                 Окно20Окно20.Hide()
-                Application.Exit()
+                If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
             Else
                 e.Cancel = True
                 Окно20Окно20.Hide()
@@ -63,7 +63,7 @@ Partial Module CodeAlg
         Else
             If UCase(Окно10Окно10.Props.MainForm) = UCase(trans("Да")) Or proj.isCLOSING Then
                 Окно10Окно10.Hide()
-                Application.Exit()
+                If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
             Else
                 e.Cancel = True
                 Окно10Окно10.Hide()
@@ -187,8 +187,8 @@ Partial Module CodeAlg
     Public Sub Окно30Окно30_DisposedEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно30Окно30.Disposed
         If DaOrNet(Окно30Окно30.Props.MainForm) Then
             ' Set before Application.Exit, which raises FormClosing on every open form. With
-            ' isCLOSING True, those handlers hide and exit instead of cancelling, and any cancel
-            ' there would stop the exit.
+            ' isCLOSING True, those handlers hide instead of cancelling, and do not call Exit again
+            ' while Exit is closing them; any cancel there would stop the exit.
             proj.isCLOSING = True
             Application.Exit()
         End If
@@ -206,7 +206,7 @@ Partial Module CodeAlg
             ' unless proj.isCLOSING is set.
             If UCase(Окно30Окно30.Props.MainForm) = UCase(trans("Да")) Or proj.isCLOSING Then
                 Окно30Окно30.Hide()
-                Application.Exit()
+                If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
             Else
                 ' Cancelling keeps the form alive and only hides it, so a later Show from another
                 ' window brings it back with its contents.
@@ -532,7 +532,7 @@ Partial Module CodeAlg
             ' application. Otherwise it is only hidden.
             If UCase(_Полезные_объекты0_Полезные_объекты0.Props.MainForm) = UCase(trans("Да")) Or proj.isCLOSING Then
                 _Полезные_объекты0_Полезные_объекты0.Hide()
-                Application.Exit()
+                If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
             Else
                 e.Cancel = True
                 _Полезные_объекты0_Полезные_объекты0.Hide()
