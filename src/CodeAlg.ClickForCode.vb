@@ -4,117 +4,117 @@ Partial Module CodeAlg
 
     Public Sub Окно10Точка240_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка240.CheckedChanged
         ' While the project is initializing, exiting here keeps the control's starting state from
-        ' overwriting Окно1.Текст1. It returns before handle1 exists, so there is nothing for
+        ' overwriting Окно1.Текст1. It returns before sobyt exists, so there is nothing for
         ' Zavershit to close.
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        ' The handle opened here is closed by Zavershit at the end of the handler. There is no
+        ' The sobyt made here is closed by Zavershit at the end of the handler. There is no
         ' Try/Finally, so that call runs only if the assignment above completes without an
         ' exception.
-        Dim handle1 As New PropertysSobyt(Окно10Точка240.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка240.MyObj, e, Nothing, "Изменение отметки")
         ' This replaces the whole text rather than appending, so whichever radio button last fired
         ' decides the line.
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "020C: create_explosion_with_radius 1 at КООРДИНАТЫ "
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка250_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка250.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка250.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка250.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "0321: kill_actor $2295"
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка260_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка260.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка260.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка260.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "0322: kill_player $PLAYER_CHAR "
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка270_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка270.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка270.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка270.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "0326: $6817 = create_actor 4@ fire "
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка280_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка280.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка280.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка280.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "0325: $6814 = create_car 1@ fire "
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка290_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка290.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка290.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка290.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "0369: put_player $PLAYER_CHAR in_car $2683 "
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка300_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка300.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка300.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка300.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "046E: put_player $PLAYER_CHAR in_RC_mode_at $3328 $3329 $3330 angle $3331 RC_model #RCGOBLIN "
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка310_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка310.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка310.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка310.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "047E:   player $PLAYER_CHAR driving_a_motorbike "
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка320_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка320.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка320.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка320.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "047A:   actor $PLAYER_ACTOR driving_a_motorbike "
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка330_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка330.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка330.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка330.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "04A8:   player $PLAYER_CHAR driving_boat "
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка340_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка340.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка340.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка340.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "04AD:   actor $5256 in_water"
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
     Public Sub Окно10Точка350_Checkedchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Точка350.CheckedChanged
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно10Точка350.MyObj, e, Nothing, "Изменение отметки")
+        Dim sobyt As New PropertysSobyt(Окно10Точка350.MyObj, e, Nothing, "Изменение отметки")
         peremens.RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text = "0325: $6814 = create_car 1@ fire "
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
@@ -122,10 +122,10 @@ Partial Module CodeAlg
         ' This is the same initialization guard as the radio handlers, so a click during startup
         ' is ignored.
         If peremens.RunProj.isINITIALIZATED Then Exit Sub
-        Dim handle1 As New PropertysSobyt(Окно30Кнопка10.MyObj, e, Nothing, "Клик")
+        Dim sobyt As New PropertysSobyt(Окно30Кнопка10.MyObj, e, Nothing, "Клик")
         peremens.RunProj.GetObjFromUniqName("Окно3.Окно3").Props.Hide()
 
-        handle1.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 
